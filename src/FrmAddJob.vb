@@ -22,6 +22,13 @@ Public Class FrmAddJob
             Dim RemoteFile As String
             Dim LocalFile As String
             CreatedJob = BITS.CreateJob(TxtJobName.Text, TxtDescription.Text)
+            ' CmbPriority lists Low, Normal, High and Foreground, the order FrmJob._ReadJob reads back.
+            Select Case CmbPriority.SelectedIndex
+                Case 0 : CreatedJob.Priority = Microsoft.Msdn.Samples.BITS.JobPriority.CAlgJobPriorityLow
+                Case 1 : CreatedJob.Priority = Microsoft.Msdn.Samples.BITS.JobPriority.CAlgJobPriorityNormal
+                Case 2 : CreatedJob.Priority = Microsoft.Msdn.Samples.BITS.JobPriority.CAlgJobPriorityHigh
+                Case 3 : CreatedJob.Priority = Microsoft.Msdn.Samples.BITS.JobPriority.CAlgJobPriorityForeground
+            End Select
             For Count = 0 To DataFiles.Rows.Count - 1
                 ' Rows with an empty cell, including the placeholder row, are skipped instead of
                 ' being passed to the job.

@@ -73,6 +73,14 @@ Public Class FrmDownloads
         Next
     End Sub
 
+    Private Sub LViewDownloads_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LViewDownloads.DoubleClick
+        If LViewDownloads.SelectedItems.Count = 0 Then Exit Sub
+        ' The Tag holds "job\file", the numbers FrmFile._Show takes.
+        Dim Numbers() As String = CStr(LViewDownloads.SelectedItems(0).Tag).Split("\"c)
+        Dim FileWindow As New FrmFile
+        FileWindow._Show(FrmFile.MODE_DISPLAY, CInt(Numbers(0)), CInt(Numbers(1)))
+    End Sub
+
     Private Sub FrmDownloads_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Cancel the close event and simply hide the window.
         e.Cancel = True

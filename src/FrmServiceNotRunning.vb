@@ -12,7 +12,12 @@ Public Class FrmServiceNotRunning
 
         Response = MsgBox("Are you sure that you want to close RALVALIN BITS?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Close RALVALIN BITS?")
 
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        If Response = MsgBoxResult.Yes Then
+            ' FormClosing would refuse the close that ends the program.
+            Cancel_Closing = False
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+            Application.Exit()
+        End If
     End Sub
 
     Private Sub TimCheckService_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimCheckService.Tick
@@ -51,5 +56,7 @@ Public Class FrmServiceNotRunning
         Controller.ServiceName = "BITS"
 
         Cancel_Closing = True
+
+        TimCheckService.Start()
     End Sub
 End Class
