@@ -95,7 +95,10 @@ Public Class FrmMain
                 If ErrorJob.State = JobState.CAlgJobstateError Or ErrorJob.State = JobState.CAlgJobstateTransientError Then
                     If Not ReportedErrors.Contains(ErrorJob.ID) Then
                         ReportedErrors.Add(ErrorJob.ID)
-                        NtfTray.ShowBalloonTip(10000, "Problem with job " & ErrorJob.DisplayName, ErrorJob.GetError.Description, ToolTipIcon.Error)
+                        NtfTray.BalloonTipIcon = ToolTipIcon.Error
+                        NtfTray.BalloonTipTitle = "Problem with job " & ErrorJob.DisplayName
+                        NtfTray.BalloonTipText = ErrorJob.GetError.Description
+                        NtfTray.ShowBalloonTip(10000)
                     End If
                 Else
                     ReportedErrors.Remove(ErrorJob.ID)
