@@ -240,7 +240,7 @@ Partial Class FrmJob
         Me.LblOwnerSIDValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOwnerSIDValue.Location = New System.Drawing.Point(50, 37)
         Me.LblOwnerSIDValue.Name = "LblOwnerSIDValue"
-        Me.LblOwnerSIDValue.Size = New System.Drawing.Size(265, 14)
+        Me.LblOwnerSIDValue.Size = New System.Drawing.Size(265, 15)
         Me.LblOwnerSIDValue.TabIndex = 20
         '
         'LblOwnerValue
@@ -248,7 +248,7 @@ Partial Class FrmJob
         Me.LblOwnerValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblOwnerValue.Location = New System.Drawing.Point(50, 15)
         Me.LblOwnerValue.Name = "LblOwnerValue"
-        Me.LblOwnerValue.Size = New System.Drawing.Size(265, 14)
+        Me.LblOwnerValue.Size = New System.Drawing.Size(265, 15)
         Me.LblOwnerValue.TabIndex = 19
         '
         'CmdTakeOwnership
@@ -642,7 +642,7 @@ Partial Class FrmJob
         Me.LblCurrentStateValue.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LblCurrentStateValue.Location = New System.Drawing.Point(74, 15)
         Me.LblCurrentStateValue.Name = "LblCurrentStateValue"
-        Me.LblCurrentStateValue.Size = New System.Drawing.Size(241, 14)
+        Me.LblCurrentStateValue.Size = New System.Drawing.Size(241, 15)
         Me.LblCurrentStateValue.TabIndex = 20
         '
         'LblErrorDesc
