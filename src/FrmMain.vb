@@ -178,6 +178,9 @@ Public Class FrmMain
         If e.CloseReason = CloseReason.UserClosing AndAlso Not My.Settings.AlwaysShutDown Then
             e.Cancel = True
             Me.Hide()
+        Else
+            ' The tray icon goes with the program: Mono fails to remove one that showed a balloon later.
+            NtfTray.Visible = False
         End If
     End Sub
 
