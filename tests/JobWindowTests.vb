@@ -54,10 +54,10 @@ Public Class JobWindowTests
 
     <Fact>
     Public Sub AJobWindowFollowsItsJobWhileSuspendedAndResumed()
-        Dim Body As Byte() = Serves("/slow/f.bin", 400000)
+        Dim Body As Byte() = Serves("/slow/f.bin", 300000)
         AddJob("/slow/f.bin", SaveAs("f.bin"), Start:=True)
         Dim JobWindow As FrmJob = OpenJob(0)
-        Assert.True(Pump(Function() JobWindow.LblBytesTotal.Text = "400,000"))
+        Assert.True(Pump(Function() JobWindow.LblBytesTotal.Text = "300,000"))
         Assert.Equal("Transferring", JobWindow.LblCurrentStateValue.Text)
 
         JobWindow.CmdSuspend.PerformClick()
@@ -77,7 +77,7 @@ Public Class JobWindowTests
 
     <Fact>
     Public Sub TheMainWindowResumesAndSuspendsTheSelectedJob()
-        Serves("/slow/g.bin", 400000)
+        Serves("/slow/g.bin", 300000)
         AddJob("/slow/g.bin", SaveAs("g.bin"))
         Main.LViewJobs.Items(0).Selected = True
         Main.MnuJobResume.PerformClick()

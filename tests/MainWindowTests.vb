@@ -79,6 +79,8 @@ Public Class MainWindowTests
         Pump(Function() False, 0.5)
         Dim Dialog As FrmServiceNotRunning = Application.OpenForms.OfType(Of FrmServiceNotRunning).Single()
         Dialog.Close()
+        AnswerNextBox(DialogResult.No)
+        Dialog.CmdShutDown.PerformClick()
         Assert.True(Dialog.Visible)
 
         File.Delete(Stopped)
