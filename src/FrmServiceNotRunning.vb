@@ -38,8 +38,8 @@ Public Class FrmServiceNotRunning
     End Sub
 
     ''' <summary>
-    ''' Load sets Cancel_Closing, so every close is refused until the timer clears it for one close;
-    ''' the flag is then re-armed.
+    ''' Load sets Cancel_Closing, so every close is refused until the timer or Shut Down clears it for
+    ''' one close; the flag is then re-armed.
     ''' </summary>
     Private Sub FrmServiceNotRunning_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         If Cancel_Closing Then
