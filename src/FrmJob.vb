@@ -197,7 +197,12 @@ Public Class FrmJob
         If Answer = MsgBoxResult.No Then Exit Sub
         ' The event is raised only after Cancel returns without throwing. Listeners can then drop
         ' the job from their own lists.
-        Job.Cancel()
+        Try
+            Job.Cancel()
+        Catch ex As Exception
+            MsgBox("Error deleting job", MsgBoxStyle.Critical, "Cannot Delete Job")
+            Exit Sub
+        End Try
         RaiseEvent EVENT_JOBDELETED()
         Me.Close()
     End Sub

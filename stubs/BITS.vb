@@ -213,6 +213,7 @@ Namespace Microsoft.Msdn.Samples.BITS
         End Sub
 
         Public Sub Cancel()
+            If _State = JobState.Acknowledged OrElse _State = JobState.Cancelled Then Throw New InvalidOperationException("The job is finished or cancelled already.")
             EndRun(JobState.Cancelled)
             For Each File As BITSFile In FileList
                 IO.File.Delete(File.TempName)

@@ -108,6 +108,17 @@ Public Class JobWindowTests
         JobWindow.CmdDelete.PerformClick()
         Assert.Equal(0, Main.LViewJobs.Items.Count)
         Assert.Equal(0, ModBITS.BITS.GetListofJobs.Count)
+
+        ' A job that another window deleted first cannot be deleted again.
+        AddJob("/h.bin", SaveAs("h.bin"))
+        Dim First As FrmJob = OpenJob(0)
+        Dim Second As FrmJob = OpenJob(0)
+        AnswerNextBox(DialogResult.Yes)
+        First.CmdDelete.PerformClick()
+        Dim Title As Func(Of String) = AnswerNextBox(DialogResult.Yes, DialogResult.OK)
+        Second.CmdDelete.PerformClick()
+        Assert.Equal("Cannot Delete Job", Title())
+        Assert.False(Second.IsDisposed)
     End Sub
 
     <Fact>

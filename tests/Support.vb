@@ -110,17 +110,20 @@ Public MustInherit Class WindowTest
     End Function
 
     ''' <summary>
-    ''' Answers the next modal box as a user would; the function gives the box's title once answered.
+    ''' Answers the next modal boxes in turn as a user would; the function gives the title of the
+    ''' last box answered.
     ''' </summary>
-    Protected Shared Function AnswerNextBox(ByVal Answer As DialogResult) As Func(Of String)
+    Protected Shared Function AnswerNextBox(ByVal ParamArray Answers() As DialogResult) As Func(Of String)
         Dim Title As String = Nothing
+        Dim Answered As Integer = 0
         Dim Clock As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler Clock.Tick, Sub()
-                                   Dim Box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(Window) Window.Modal)
+                                   Dim Box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(Window) Window.Modal AndAlso Window.DialogResult = DialogResult.None)
                                    If Box Is Nothing Then Return
-                                   Clock.Stop()
                                    Title = Box.Text
-                                   Box.DialogResult = Answer
+                                   Box.DialogResult = Answers(Answered)
+                                   Answered += 1
+                                   If Answered = Answers.Length Then Clock.Stop()
                                End Sub
         Clock.Start()
         Return Function() Title
