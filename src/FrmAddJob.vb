@@ -47,10 +47,10 @@ Public Class FrmAddJob
             RaiseEvent JobAdded()
         Catch ex As System.ArgumentException
             MsgBox("An error occured while creating the job. Please check if you have entered valid remote and local names!", MsgBoxStyle.Critical, "Error Creating Job")
-            CreatedJob.Cancel()
+            If CreatedJob IsNot Nothing Then CreatedJob.Cancel()
         Catch ex As Exception
             MsgBox("An error occured while creating the job.", MsgBoxStyle.Critical, "Error Creating Job")
-            CreatedJob.Cancel()
+            If CreatedJob IsNot Nothing Then CreatedJob.Cancel()
         Finally
         End Try
     End Sub

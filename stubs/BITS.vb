@@ -40,7 +40,11 @@ Namespace Microsoft.Msdn.Samples.BITS
             End SyncLock
         End Function
 
+        ''' <summary>
+        ''' The service takes display names of up to 256 characters.
+        ''' </summary>
         Public Function CreateJob(ByVal DisplayName As String, ByVal Description As String) As Job
+            If DisplayName.Length > 256 Then Throw New ArgumentException("The display name is longer than 256 characters.", NameOf(DisplayName))
             Dim NewJob As New Job(DisplayName, Description)
             SyncLock Queue
                 Queue.Add(NewJob)

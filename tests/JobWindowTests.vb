@@ -45,9 +45,16 @@ Public Class JobWindowTests
     End Sub
 
     <Fact>
-    Public Sub AnInvalidSaveAsNameCancelsTheNewJob()
+    Public Sub AnInvalidNameGivesAnErrorAndNoJob()
         Dim Title As Func(Of String) = AnswerNextBox(DialogResult.OK)
-        AddJob("/e.bin", "relative/e.bin")
+        Dim AddWindow As FrmAddJob = AddJob("/e.bin", "relative/e.bin")
+        Assert.Equal("Error Creating Job", Title())
+        Assert.Equal(0, ModBITS.BITS.GetListofJobs.Count)
+
+        ' The service refuses the job itself, so there is no job to cancel.
+        AddWindow.TxtJobName.Text = New String("L"c, 257)
+        Title = AnswerNextBox(DialogResult.OK)
+        AddWindow.CmdCreateJob.PerformClick()
         Assert.Equal("Error Creating Job", Title())
         Assert.Equal(0, ModBITS.BITS.GetListofJobs.Count)
     End Sub
