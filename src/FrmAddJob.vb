@@ -34,7 +34,9 @@ Public Class FrmAddJob
                 ' being passed to the job.
                 If DataFiles.Rows(Count).Cells(0).Value <> "" And DataFiles.Rows(Count).Cells(1).Value <> "" Then
                     LocalFile = DataFiles.Rows(Count).Cells(1).Value
-                    RemoteFile = CmbProtocol.Text & DataFiles.Rows(Count).Cells(0).Value
+                    ' A row added with "Add File" keeps its protocol in its Tag; a row typed into the
+                    ' grid takes the protocol chosen now.
+                    RemoteFile = If(DataFiles.Rows(Count).Tag, CmbProtocol.Text) & DataFiles.Rows(Count).Cells(0).Value
                     ' AddFile takes the local path first, then the remote address.
                     CreatedJob.AddFile(LocalFile, RemoteFile)
                 End If
@@ -69,7 +71,7 @@ Public Class FrmAddJob
 
         Dim Row As String()
         Row = New String() {TxtRemoteFile.Text, TxtLocalFile.Text}
-        DataFiles.Rows.Add(Row)
+        DataFiles.Rows(DataFiles.Rows.Add(Row)).Tag = CmbProtocol.Text
 
         TxtRemoteFile.Text = ""
         TxtLocalFile.Text = ""

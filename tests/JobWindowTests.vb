@@ -15,10 +15,12 @@ Public Class JobWindowTests
     End Function
 
     <Fact>
-    Public Sub AnAddedJobHasItsChosenPriority()
-        AddJob("/e.bin", SaveAs("e.bin"), Priority:=2)
+    Public Sub AnAddedJobHasItsChosenPriorityAndProtocol()
+        AddJob("/e.bin", SaveAs("e.bin"), Priority:=2, Protocol:=1)
         Assert.Equal(1, Main.LViewJobs.Items.Count)
-        Assert.Equal("High", OpenJob(0).CmbPriority.Text)
+        Dim JobWindow As FrmJob = OpenJob(0)
+        Assert.Equal("High", JobWindow.CmbPriority.Text)
+        Assert.Equal("HTTPS://" & Server() & "/e.bin", JobWindow.LViewFiles.Items(0).SubItems(1).Text)
     End Sub
 
     <Fact>

@@ -139,10 +139,11 @@ Public MustInherit Class WindowTest
     ''' <summary>
     ''' Shows the main window and adds a job of one file through FrmAddJob, as a user fills it in.
     ''' </summary>
-    Protected Function AddJob(ByVal RemotePath As String, ByVal SaveAs As String, Optional ByVal Priority As Integer = 1, Optional ByVal Start As Boolean = False) As FrmAddJob
+    Protected Function AddJob(ByVal RemotePath As String, ByVal SaveAs As String, Optional ByVal Priority As Integer = 1, Optional ByVal Start As Boolean = False, Optional ByVal Protocol As Integer = 0) As FrmAddJob
         Main.Show()
         Main.MnuFileAddJob.PerformClick()
         Dim AddWindow As FrmAddJob = Application.OpenForms.OfType(Of FrmAddJob).Last()
+        AddWindow.CmbProtocol.SelectedIndex = Protocol
         AddWindow.TxtRemoteFile.Text = Server() & RemotePath
         AddWindow.TxtLocalFile.Text = SaveAs
         AddWindow.CmdAddFile.PerformClick()
