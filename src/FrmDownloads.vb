@@ -82,9 +82,12 @@ Public Class FrmDownloads
     End Sub
 
     Private Sub FrmDownloads_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Cancel the close event and simply hide the window.
-        e.Cancel = True
-        Me.Hide()
+        ' Cancel the user's close and simply hide the window; any other close, such as the program
+        ' ending, goes ahead.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Hide()
+        End If
     End Sub
 
 End Class

@@ -68,6 +68,12 @@ Public Class MainWindowTests
         Downloads.Close()
         Assert.False(Downloads.Visible)
         Assert.False(Downloads.IsDisposed)
+
+        ' File > Exit closes it with the rest of the program.
+        Main.MnuFileExit.PerformClick()
+        Application.DoEvents()
+        Assert.True(Main.IsDisposed)
+        Assert.True(Downloads.IsDisposed)
     End Sub
 
     <Fact>
