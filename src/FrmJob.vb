@@ -110,8 +110,8 @@ Public Class FrmJob
                     items.SubItems.Add(Format(Job.Files.Item(i).Progress.BytesTransferred, "##,##0"))
                     items.SubItems.Add(Format(Job.Files.Item(i).Progress.BytesTotal, "##,##0"))
                     ' The "%" format multiplies by 100. For example, 512 of 2048 bytes shows as
-                    ' "25.00%".
-                    items.SubItems.Add(Format(Job.Files.Item(i).Progress.BytesTransferred / Job.Files.Item(i).Progress.BytesTotal, "##0.00%"))
+                    ' "25.00%", and a file of 0 bytes as "100.00%".
+                    items.SubItems.Add(Format(If(Job.Files.Item(i).Progress.BytesTotal = 0, 1, Job.Files.Item(i).Progress.BytesTransferred / Job.Files.Item(i).Progress.BytesTotal), "##0.00%"))
                 Else 'size is unknown
                     items.SubItems.Add("?")
                     items.SubItems.Add("?")
@@ -130,7 +130,7 @@ Public Class FrmJob
                 If Job.Files.Item(i).Progress.BytesTotal < 1000000000000000000D Then
                     LViewFiles.Items.Item(i).SubItems.Item(2).Text = Format(Job.Files.Item(i).Progress.BytesTransferred, "##,##0")
                     LViewFiles.Items.Item(i).SubItems.Item(3).Text = Format(Job.Files.Item(i).Progress.BytesTotal, "##,##0")
-                    LViewFiles.Items.Item(i).SubItems.Item(4).Text = Format(Job.Files.Item(i).Progress.BytesTransferred / Job.Files.Item(i).Progress.BytesTotal, "##0.00%")
+                    LViewFiles.Items.Item(i).SubItems.Item(4).Text = Format(If(Job.Files.Item(i).Progress.BytesTotal = 0, 1, Job.Files.Item(i).Progress.BytesTransferred / Job.Files.Item(i).Progress.BytesTotal), "##0.00%")
                 Else
                     LViewFiles.Items.Item(i).SubItems.Item(2).Text = "?"
                     LViewFiles.Items.Item(i).SubItems.Item(3).Text = "?"
