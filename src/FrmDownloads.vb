@@ -3,6 +3,11 @@ Imports Microsoft.Msdn.Samples.BITS
 
 Public Class FrmDownloads
 
+    ''' <summary>
+    ''' The number of jobs at the last tick.
+    ''' </summary>
+    Private JobCount As Integer
+
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         'Check the BITS Service is running
@@ -21,8 +26,9 @@ Public Class FrmDownloads
         End Try
 
         ''if the number of current jobs differs from the
-        ''number of items in the list clear the list
-        If DOWNLOADS.Count <> LViewDownloads.Items.Count Then LViewDownloads.Items.Clear()
+        ''number at the last tick clear the list
+        If DOWNLOADS.Count <> JobCount Then LViewDownloads.Items.Clear()
+        JobCount = DOWNLOADS.Count
         Dim ICOUNT As Integer = 0
 
         For intJOBS As Integer = 0 To DOWNLOADS.Count - 1
