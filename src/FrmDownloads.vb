@@ -12,9 +12,10 @@ Public Class FrmDownloads
 
         'Check the BITS Service is running
         'if it is not exit
-        Dim BITSService As New ServiceProcess.ServiceController("BITS")
-        BITSService.Refresh()
-        If Not BITSService.Status = ServiceProcess.ServiceControllerStatus.Running Then Exit Sub
+        Using BITSService As New ServiceProcess.ServiceController("BITS")
+            BITSService.Refresh()
+            If Not BITSService.Status = ServiceProcess.ServiceControllerStatus.Running Then Exit Sub
+        End Using
 
         'get the collection of current downloads
         Dim DOWNLOADS As JobCollection

@@ -72,15 +72,16 @@ Public Class FrmMain
         ' when called ->Timer routine, called each time set in settings.
         '-------------------------------------------------------------------
 
-        Dim BITSService As New ServiceController("BITS")
-        BITSService.Refresh()
-        If Not BITSService.Status = ServiceControllerStatus.Running Then
-            If ServiceWindow Is Nothing Then
-                ServiceWindow = New FrmServiceNotRunning
-                ServiceWindow.Show()
+        Using BITSService As New ServiceController("BITS")
+            BITSService.Refresh()
+            If Not BITSService.Status = ServiceControllerStatus.Running Then
+                If ServiceWindow Is Nothing Then
+                    ServiceWindow = New FrmServiceNotRunning
+                    ServiceWindow.Show()
+                End If
+                Exit Sub
             End If
-            Exit Sub
-        End If
+        End Using
 
         Dim Jobs As JobCollection = ModBITS.BITS.GetListofJobs
         ' From the last job back, so that finishing a job does not move the ones still to check.

@@ -59,4 +59,8 @@ Public Class FrmServiceNotRunning
 
         TimCheckService.Start()
     End Sub
+
+    Private Sub FrmServiceNotRunning_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        Controller.Dispose()
+    End Sub
 End Class
