@@ -86,8 +86,7 @@ Public Class FrmAddJob
 
         If DataFiles.Rows.Count > 0 Then
             Dim ans As Integer = MsgBox("Are you sure that you want to delete the selected item?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Delete Item?")
-            ' 6 is the value of MsgBoxResult.Yes.
-            If ans = 6 Then
+            If ans = MsgBoxResult.Yes Then
                 ' Only the first selected row is removed, even when several are selected.
                 DataFiles.Rows.RemoveAt(DataFiles.SelectedRows(0).Index)
             End If

@@ -85,7 +85,7 @@ Public Class FrmFile
         LblTransferredValue.Text = Me.File.Progress.Completed.ToString()
 
         ' The progress bar only takes integer values
-        If Me.File.Progress.BytesTotal < 2147483647D Then
+        If Me.File.Progress.BytesTotal < Int32.MaxValue Then
             PrgBytes.Minimum = 0
             PrgBytes.Maximum = CInt(Me.File.Progress.BytesTotal)
             ' ProgressBar.Value must lie between Minimum and Maximum, or the setter throws.
