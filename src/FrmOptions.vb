@@ -45,9 +45,9 @@ Public Class FrmOptions
                 CmbRefresh.SelectedIndex = 5
                 Txtms.Text = CStr(My.Settings.Refresh)
         End Select
-        ChkAutoFinishJob.Checked = CBool(My.Settings.Auto_SaveToFile)
-        ChkShutDown.Checked = CBool(My.Settings.AlwaysShutDown)
-        ChkNotification.Checked = CBool(My.Settings.Warn_Errors)
+        ChkAutoFinishJob.Checked = My.Settings.Auto_SaveToFile
+        ChkShutDown.Checked = My.Settings.AlwaysShutDown
+        ChkNotification.Checked = My.Settings.Warn_Errors
     End Sub
 
     Private Sub CmdOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdOk.Click
@@ -66,9 +66,9 @@ Public Class FrmOptions
         ' Only Custom is checked with IsNumeric. Presets rely on the handler having already
         ' written Txtms.
         My.Settings.Refresh = CInt(Txtms.Text)
-        My.Settings.Auto_SaveToFile = CBool(ChkAutoFinishJob.Checked)
-        My.Settings.AlwaysShutDown = CBool(ChkShutDown.Checked)
-        My.Settings.Warn_Errors = CBool(ChkNotification.Checked)
+        My.Settings.Auto_SaveToFile = ChkAutoFinishJob.Checked
+        My.Settings.AlwaysShutDown = ChkShutDown.Checked
+        My.Settings.Warn_Errors = ChkNotification.Checked
 
         My.Settings.Save()
         My.Settings.Reload()
