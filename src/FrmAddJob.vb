@@ -58,7 +58,6 @@ Public Class FrmAddJob
     End Sub
 
     Private Sub CmdAddFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdAddFile.Click
-        Dim ListViewitem As New ListViewItem
         If TxtLocalFile.Text = "" Then
             MsgBox("You have to specify a local file name!", MsgBoxStyle.Critical, "Local File Name Missing")
             Exit Sub
@@ -66,8 +65,6 @@ Public Class FrmAddJob
             MsgBox("You have to specify a remote file!", MsgBoxStyle.Critical, "Remote File Missing")
             Exit Sub
         End If
-        ListViewitem.Text = CmbProtocol.Text & TxtRemoteFile.Text
-
 
         Dim Row As String()
         Row = New String() {TxtRemoteFile.Text, TxtLocalFile.Text}
