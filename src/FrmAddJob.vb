@@ -1,13 +1,13 @@
 Public Class FrmAddJob
     Public Event JobAdded()
-    Private Sub FrmAddDownload_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmAddJob_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TxtJobName.Text = "Download created on " & Date.Now.ToLongDateString & " " & Date.Now.ToLongTimeString
         ' Index 1 is "Normal" in the designer's item list.
         CmbPriority.SelectedIndex = 1
         CmbProtocol.SelectedIndex = 0
     End Sub
 
-    Private Sub CmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCreateJob.Click
+    Private Sub CmdCreateJob_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdCreateJob.Click
         Dim Count As Integer
 
         ' The grid's blank new-row placeholder is excluded from the count, e.g. one entered file
